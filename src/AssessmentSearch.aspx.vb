@@ -22,7 +22,7 @@ Partial Class PAssessment_AssessmentSearch
             _grenscript.ConvertToDate(txtAssessmentTo.Value, dtToDate, "dd/MM/yyyy")
             If dtFromDate > dtToDate Then
                 _grenscript.RunScript(Me, "$('#AssessmentSearch').show();$('#ColumnDiv').hide();", True)
-                _grenscript.RunScript(Me, "$('#AssessmentSearch').hide();", True)
+                _grenscript.RunScript(Me, "$('#SearchListDiv').hide();", True)
                 _grenscript.RunScript(Me, "ShowError('Warning','Please  enter From Date should be less than To Date.');", False)
                 txtAssessmentFrom.Focus()
                 GoTo EndEvent
@@ -64,6 +64,13 @@ EndEvent:
                         sbResult.AppendLine("<li><a href=" & """" & "javascript:InsertSurgery(" & "'" & ScriptArgument(dr("SRC_DESC").ToString()) & "','" & ScriptArgument(dr("SR_CODE").ToString()) & "');" & """" & ">" & HighlightMatch(dr("SRC_DESC").ToString, paramData("sFilter").ToString) & "</a></li>")
                     Next
                     If oDatatable.Rows.Count > 0 Then sbResult.AppendLine("</Ul>")
+                Case "Doctor"
+                    oDatatable = oData.GetDoctorSearch(paramData("sFilter"))
+                    If oDatatable.Rows.Count > 0 Then sbResult.AppendLine("<Ul>")
+                    For Each dr As DataRow In oDatatable.Rows
+                        sbResult.AppendLine("<li><a href=" & """" & "javascript:InsertDoctor(" & "'" & ScriptArgument(dr("DOC_NAME").ToString()) & "','" & ScriptArgument(dr("DO_CODE").ToString()) & "');" & """" & ">" & HighlightMatch(dr("DOC_NAME").ToString, paramData("sFilter").ToString) & "</a></li>")
+                    Next
+                    If oDatatable.Rows.Count > 0 Then sbResult.AppendLine("</Ul>")
                 Case "Room" 'Room Category 
                     oDatatable = oData.GetRoomType(paramData("sFilter"), "", "")
                     If oDatatable.Rows.Count > 0 Then sbResult.AppendLine("<Ul>")
@@ -94,11 +101,10 @@ EndEvent:
 
     Private Shared Function HighlightMatch(ByVal sText As String, ByVal sFilter As String) As String
         Dim sbText As New System.Text.StringBuilder
-        Dim sMarked As String = "<span style='color:red'>" & System.Web.HttpUtility.HtmlEncode(sFilter) & "</span>"
         Dim iPos As Integer = 0
         For Each m As Match In Regex.Matches(sText, Regex.Escape(sFilter), RegexOptions.IgnoreCase)
             sbText.Append(System.Web.HttpUtility.HtmlEncode(sText.Substring(iPos, m.Index - iPos)))
-            sbText.Append(sMarked)
+            sbText.Append("<span style='color:red'>" & System.Web.HttpUtility.HtmlEncode(m.Value) & "</span>")
             iPos = m.Index + m.Length
         Next
         sbText.Append(System.Web.HttpUtility.HtmlEncode(sText.Substring(iPos)))

@@ -5,6 +5,7 @@ Imports System.Web.UI.WebControls
 Namespace ASP
     Public Class passessment_assessmentsearch_aspx
         Inherits Global.PAssessment_AssessmentSearch
+        Implements System.Web.SessionState.IRequiresSessionState
 
         Private Shared __initialized As Boolean
 

@@ -1,0 +1,6 @@
+Namespace Cylaza.Mediware.CAS.Core
+
+    Public Class Criteria
+    End Class
+
+End Namespace

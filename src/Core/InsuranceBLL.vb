@@ -1,0 +1,6 @@
+Namespace Cylaza.Mediware.CAS.Core
+
+    Public Class InsuranceBLL
+    End Class
+
+End Namespace

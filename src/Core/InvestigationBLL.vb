@@ -1,0 +1,6 @@
+Namespace Cylaza.Mediware.CAS.Core
+
+    Public Class InvestigationBLL
+    End Class
+
+End Namespace
