@@ -81,7 +81,7 @@ EndEvent:
                         sbResult.AppendLine("</Ul>")
                     Else
                         sbResult.AppendLine("<Ul>")
-                        sbResult.AppendLine("<li><a><span style='color:red'>No Data Found</span></a><li>")
+                        sbResult.AppendLine("<li><a><span style='color:red'>No Data Found</span></a></li>")
                         sbResult.AppendLine("</Ul>")
                     End If
 
@@ -265,6 +265,8 @@ EndEvent:
 
         Catch ex As Exception
             dDatable.Dispose()
+            objLog.AddToLogFile("Method : " & System.Reflection.MethodInfo.GetCurrentMethod.Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
+            objLog.RunScript(Me, "ShowError('Error','Error ! " & System.Web.HttpUtility.JavaScriptStringEncode(ex.Message.Trim) & "');", False)
         End Try
     End Sub
 
@@ -347,7 +349,7 @@ EndEvent:
                 End If
 
                 If AssNo.Trim.Length > 0 Then
-                    Response.Redirect("Assessment.aspx?PAssNo=" & AssNo & "&Mode=" & modeStatus & "&IPNO=" & PatIPNO & "")
+                    Response.Redirect("Assessment.aspx?PAssNo=" & AssNo & "&Mode=" & modeStatus & "&IPNO=" & PatIPNO & "", False)
                 Else
                     Throw New Exception("Assessment No Not Found !")
                 End If

@@ -103,6 +103,15 @@ Public Class AssessmentSearchTests
     End Sub
 
     <Fact>
+    Public Sub Search_AfterTheSessionIsLost_ShowsTheError()
+        Dim oExpired As New SiteClient
+        For Each oField As KeyValuePair(Of String, String) In _site.Fields
+            oExpired.Fields(oField.Key) = oField.Value
+        Next
+        Assert.Contains("ShowError('Error',", oExpired.PostBack("btnAssessmentSearch"))
+    End Sub
+
+    <Fact>
     Public Sub Paging_ShowsTheNextPage()
         AssertRows(Search("txtPtName", "ZTQ LONG"), {"ZTL01", "ZTL10"}, {"ZTL11"})
         AssertRows(_site.PostBack("grdAssesment", "Page$2"), {"ZTL11", "ZTL12"}, {"ZTL01", "ZTL10"})
