@@ -10,20 +10,20 @@ Imports System.Text.RegularExpressions
 Partial Class PAssessment_AssessmentSearch
     Inherits System.Web.UI.Page
 
-    Dim _grenscript As New GenFunction
+    Dim _genScript As New GenFunction
 
     Protected Sub btnAssessmentSearch_ServerClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAssessmentSearch.ServerClick
         Dim dtFromDate As DateTime = New DateTime()
         Dim dtToDate As DateTime = New DateTime()
 
-        _grenscript.RunScript(Me, "datetimepicker1();", False)
+        _genScript.RunScript(Me, "datetimepicker1();", False)
         If txtAssessmentFrom.Value.Trim.Length > 0 And txtAssessmentTo.Value.Trim.Length > 0 Then
-            _grenscript.ConvertToDate(txtAssessmentFrom.Value, dtFromDate, "dd/MM/yyyy")
-            _grenscript.ConvertToDate(txtAssessmentTo.Value, dtToDate, "dd/MM/yyyy")
+            _genScript.ConvertToDate(txtAssessmentFrom.Value, dtFromDate, "dd/MM/yyyy")
+            _genScript.ConvertToDate(txtAssessmentTo.Value, dtToDate, "dd/MM/yyyy")
             If dtFromDate > dtToDate Then
-                _grenscript.RunScript(Me, "$('#AssessmentSearch').show();$('#ColumnDiv').hide();", True)
-                _grenscript.RunScript(Me, "$('#SearchListDiv').hide();", True)
-                _grenscript.RunScript(Me, "ShowError('Warning','Please  enter From Date should be less than To Date.');", False)
+                _genScript.RunScript(Me, "$('#AssessmentSearch').show();$('#ColumnDiv').hide();", True)
+                _genScript.RunScript(Me, "$('#SearchListDiv').hide();", True)
+                _genScript.RunScript(Me, "ShowError('Warning','Please  enter From Date should be less than To Date.');", False)
                 txtAssessmentFrom.Focus()
                 GoTo EndEvent
             End If
@@ -137,7 +137,7 @@ EndEvent:
         Dim dDatable As New DataTable
         Dim objLog As New GenFunction
         Dim res As Boolean
-        Dim oAssessmetnBLL As New PAssessmentBLL
+        Dim oAssessmentBLL As New PAssessmentBLL
         Try
             Dim strFromDate As DateTime
             res = objLog.ConvertToDate(txtAssessmentFrom.Value, strFromDate, "dd/MM/yyyy")
@@ -151,7 +151,7 @@ EndEvent:
             If txtPId.Value.Trim.Length > 0 Then
                 Dim oPatientBll As New PatientBLL
                 txtPId.Value = oPatientBll.PatientNumberConvert(txtPId.Value.Trim)
-                _grenscript.RunScript(Me, "$('#txtPatientID').val('" & txtPId.Value & "')", False)
+                _genScript.RunScript(Me, "$('#txtPatientID').val('" & txtPId.Value & "')", False)
                 fromClause &= " AND A. PT_NO ='" & txtPId.Value.Trim.ToUpper.Replace("'", "") & "' "
             End If
             If txtPtName.Value.Trim.Length > 0 Then
@@ -179,7 +179,7 @@ EndEvent:
             If txtIPNO.Value.Trim.Length > 0 Then
                 Dim oPatientBll As New PatientBLL
                 txtIPNO.Value = oPatientBll.PatientNumberConvert(txtIPNO.Value.Trim)
-                _grenscript.RunScript(Me, "$('#txtPatientID').val('" & txtIPNO.Value & "')", False)
+                _genScript.RunScript(Me, "$('#txtPatientID').val('" & txtIPNO.Value & "')", False)
                 fromClause &= " AND  A.IP_NO ='" & txtIPNO.Value.Trim.ToUpper.Replace("'", "") & "' "
             End If
 
@@ -213,7 +213,7 @@ EndEvent:
 
             If txtAssessmentFrom.Value.Trim.Length = 0 And txtAssessmentTo.Value.Trim.Length > 0 Then
                 txtAssessmentFrom.Focus()
-                _grenscript.RunScript(Me, "ShowError('Warning','Please select A Valid from Date ');", False)
+                _genScript.RunScript(Me, "ShowError('Warning','Please select A Valid from Date ');", False)
                 Exit Sub
             End If
             fromClause = fromClause.Trim
@@ -228,12 +228,12 @@ EndEvent:
             oHosSetDto = oSettingBLL.GetHospitalSettings()
 
             fromClause += " and A.mh_code='" & Session("HoCode").ToString.Trim & "'"
-            dDatable = oAssessmetnBLL.GetPatientAssessmentView(fromClause)
+            dDatable = oAssessmentBLL.GetPatientAssessmentView(fromClause)
             If dDatable.Rows.Count = 0 Then
                 grdAssesment.DataSource = Nothing
                 grdAssesment.DataBind()
-                _grenscript.RunScript(Me, "$('#AssessmentSearch').show();$('#ColumnDiv').hide();", True)
-                _grenscript.RunScript(Me, "$('#SearchListDiv').hide();", True)
+                _genScript.RunScript(Me, "$('#AssessmentSearch').show();$('#ColumnDiv').hide();", True)
+                _genScript.RunScript(Me, "$('#SearchListDiv').hide();", True)
                 If txtAssessmentFrom.Value.Trim.Length = 0 And txtAssessmentTo.Value.Trim.Length = 0 Then
                     objLog.RunScript(Me, "ShowError('Warning','No patient found in given criteria')", False)
                 Else
@@ -258,8 +258,8 @@ EndEvent:
                         End If
                     Next
                 End With
-                _grenscript.RunScript(Me, "$('#AssessmentSearch').hide();$('#ColumnDiv').hide();$('#divdemmy').show();  $('#imgViewSearch').show();$('#searchBtn').show();", True)
-                _grenscript.RunScript(Me, "$('#SearchListDiv').show();", True)
+                _genScript.RunScript(Me, "$('#AssessmentSearch').hide();$('#ColumnDiv').hide();$('#divdemmy').show();  $('#imgViewSearch').show();$('#searchBtn').show();", True)
+                _genScript.RunScript(Me, "$('#SearchListDiv').show();", True)
 
             End If
 
@@ -271,7 +271,7 @@ EndEvent:
     End Sub
 
     Protected Sub btnClear_ServerClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClear.ServerClick
-        _grenscript.RunScript(Me, "$('#SearchListDiv').hide();$('#divdemmy').hide();", True)
+        _genScript.RunScript(Me, "$('#SearchListDiv').hide();$('#divdemmy').hide();", True)
 
         grdAssesment.DataSource = Nothing
         grdAssesment.DataBind()
@@ -297,7 +297,7 @@ EndEvent:
         txtSurgery.Value = ""
         hidSurgery.Value = ""
         txtAssessmentNo.Value = String.Empty
-        _grenscript.RunScript(Me, " $('#DivPatInfo').fadeOut(1000);", False)
+        _genScript.RunScript(Me, " $('#DivPatInfo').fadeOut(1000);", False)
 
     End Sub
 
@@ -313,14 +313,14 @@ EndEvent:
 
             Dim objComm As New GenFunction
             objComm.CheckSession()
-            _grenscript.RunScript(Me, "  $('#searchBtn').hide();", True)
+            _genScript.RunScript(Me, "  $('#searchBtn').hide();", True)
 
-            _grenscript.RunScript(Me, "  $('#SearchListGridDiv').hide();", True)
+            _genScript.RunScript(Me, "  $('#SearchListGridDiv').hide();", True)
             txtAssessmentFrom.Value = Date.Now.AddMonths(-2).ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
             txtAssessmentTo.Value = Date.Now.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
-            _grenscript.RunScript(Me, "$('#SearchListDiv').hide();", True)
+            _genScript.RunScript(Me, "$('#SearchListDiv').hide();", True)
         End If
-        _grenscript.RunScript(Me, "FrDate();ToDate();", False)
+        _genScript.RunScript(Me, "FrDate();ToDate();", False)
 
         txtPId.Focus()
     End Sub
