@@ -36,8 +36,6 @@ EndEvent:
     Public Shared Function LoadAjax(ByVal paramData As Dictionary(Of String, String)) As String
         Dim objLog As GenFunction
         Dim oData As New PAssessmentBLL
-        Dim InvBL As New InvestigationBLL
-        Dim InsuBLL As New InsuranceBLL
         Dim oDatatable As New DataTable
         Dim sbResult As New System.Text.StringBuilder
         sbResult.Append("")
@@ -127,8 +125,6 @@ EndEvent:
     End Sub
 
     Private Sub AssesmentSearch()
-        Dim oOutpBll As New OutPatientBLL
-        Dim oCriteria As Criteria
         Dim oSettingBLL As New SettingsBLL
         Dim oHosSetDto As New HospitalSettingsDto
         Dim fromClause As String = ""
@@ -144,8 +140,6 @@ EndEvent:
 
             Dim strToDate As DateTime
             res = objLog.ConvertToDate(txtAssessmentTo.Value, strToDate, "dd/MM/yyyy")
-            oCriteria = New Criteria
-            Dim DoctorCode As String = hidDoctor.Value
 
             oHosSetDto = oSettingBLL.GetHospitalSettings()
             If txtPId.Value.Trim.Length > 0 Then

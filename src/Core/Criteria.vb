@@ -1,6 +1,0 @@
-Namespace Cylaza.Mediware.CAS.Core
-
-    Public Class Criteria
-    End Class
-
-End Namespace

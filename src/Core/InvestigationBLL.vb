@@ -1,6 +1,0 @@
-Namespace Cylaza.Mediware.CAS.Core
-
-    Public Class InvestigationBLL
-    End Class
-
-End Namespace

@@ -1,6 +1,0 @@
-Namespace Cylaza.Mediware.CAS.Core
-
-    Public Class OutPatientBLL
-    End Class
-
-End Namespace
